@@ -59,6 +59,8 @@ Public Class Rules
     ''' asks every other open form to close.
     ''' </summary>
     Private Sub Rules_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
+        ' Mono's Application.Exit raises this event again for this form: the first call does the work.
+        If e.CloseReason = CloseReason.ApplicationExitCall Then Return
         RegisterForm.Close()
         Login_Form.Close()
         Application.Exit()

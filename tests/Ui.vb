@@ -1,0 +1,48 @@
+Imports System.Reflection
+Imports System.Threading
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>Runs form code on a thread of its own, pumps its messages and answers its dialogs.</summary>
+Public Module Ui
+    Public Sub RunUi(body As Action)
+        Dim failure As Exception = Nothing
+        Dim t As New Thread(Sub()
+                                Try
+                                    SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+                                    body()
+                                Catch ex As Exception
+                                    failure = ex
+                                End Try
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        t.Join()
+        If failure IsNot Nothing Then Throw New Exception(failure.ToString())
+    End Sub
+
+    Public Sub PumpUntil(done As Func(Of Boolean), Optional seconds As Integer = 20)
+        Dim deadline = DateTime.Now.AddSeconds(seconds)
+        While Not done()
+            If DateTime.Now > deadline Then Throw New TimeoutException()
+            Application.DoEvents()
+            Thread.Sleep(10)
+        End While
+    End Sub
+
+    ''' <summary>Closes each message box that opens, answering it with the next of answers (OK when they run out), and records its text.</summary>
+    Public Function AnswerDialogs(ParamArray answers As DialogResult()) As List(Of String)
+        Dim texts As New List(Of String)
+        Dim timer As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler timer.Tick, Sub()
+                                   For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+                                       Dim field = f.GetType().GetField("msgbox_text", BindingFlags.Instance Or BindingFlags.NonPublic)
+                                       If field Is Nothing OrElse Not f.Visible Then Continue For
+                                       f.DialogResult = If(texts.Count < answers.Length, answers(texts.Count), DialogResult.OK)
+                                       texts.Add(CStr(field.GetValue(f)))
+                                   Next
+                               End Sub
+        timer.Start()
+        Return texts
+    End Function
+End Module
