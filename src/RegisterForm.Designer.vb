@@ -36,7 +36,7 @@ Partial Class RegisterForm
         Me.NameTextBox = New System.Windows.Forms.TextBox()
         Me.Panel3 = New System.Windows.Forms.Panel()
         Me.Label3 = New System.Windows.Forms.Label()
-        Me.SignUpButton = New System.Windows.Forms.Button()
+        Me.SendButton = New System.Windows.Forms.Button()
         Me.Panel1.SuspendLayout()
         Me.Panel2.SuspendLayout()
         CType(Me.PictureBox5, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -67,7 +67,7 @@ Partial Class RegisterForm
         Me.Panel2.Controls.Add(Me.LabelUN)
         Me.Panel2.Controls.Add(Me.NameTextBox)
         Me.Panel2.Controls.Add(Me.Panel3)
-        Me.Panel2.Controls.Add(Me.SignUpButton)
+        Me.Panel2.Controls.Add(Me.SendButton)
         Me.Panel2.Location = New System.Drawing.Point(10, 10)
         Me.Panel2.Name = "Panel2"
         Me.Panel2.Size = New System.Drawing.Size(327, 283)
@@ -193,20 +193,20 @@ Partial Class RegisterForm
         Me.Label3.Text = "Sign Up"
         Me.Label3.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'SignUpButton
+        'SendButton
         '
-        Me.SignUpButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(178, Byte), Integer), CType(CType(66, Byte), Integer))
-        Me.SignUpButton.Cursor = System.Windows.Forms.Cursors.Hand
-        Me.SignUpButton.FlatAppearance.BorderColor = System.Drawing.Color.DodgerBlue
-        Me.SignUpButton.FlatAppearance.BorderSize = 2
-        Me.SignUpButton.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold)
-        Me.SignUpButton.ForeColor = System.Drawing.Color.White
-        Me.SignUpButton.Location = New System.Drawing.Point(38, 232)
-        Me.SignUpButton.Name = "SignUpButton"
-        Me.SignUpButton.Size = New System.Drawing.Size(120, 36)
-        Me.SignUpButton.TabIndex = 5
-        Me.SignUpButton.Text = "Sign Up"
-        Me.SignUpButton.UseVisualStyleBackColor = False
+        Me.SendButton.BackColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(178, Byte), Integer), CType(CType(66, Byte), Integer))
+        Me.SendButton.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.SendButton.FlatAppearance.BorderColor = System.Drawing.Color.DodgerBlue
+        Me.SendButton.FlatAppearance.BorderSize = 2
+        Me.SendButton.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold)
+        Me.SendButton.ForeColor = System.Drawing.Color.White
+        Me.SendButton.Location = New System.Drawing.Point(38, 232)
+        Me.SendButton.Name = "SendButton"
+        Me.SendButton.Size = New System.Drawing.Size(120, 36)
+        Me.SendButton.TabIndex = 5
+        Me.SendButton.Text = "Sign Up"
+        Me.SendButton.UseVisualStyleBackColor = False
         '
         'RegisterForm
         '
@@ -238,7 +238,7 @@ Partial Class RegisterForm
     Friend WithEvents NameTextBox As TextBox
     Friend WithEvents Panel3 As Panel
     Friend WithEvents Label3 As Label
-    Friend WithEvents SignUpButton As Button
+    Friend WithEvents SendButton As Button
     Friend WithEvents LabelLN As Label
     Friend WithEvents TextBoxLastname As TextBox
     Friend WithEvents LabelFN As Label
