@@ -19,12 +19,16 @@ Public Class SendFormTests
         File.Delete(credentials)
     End Sub
 
-    ''' <summary>Opens the launcher, clicks its button and fills every text box of the form that opens with its own name.</summary>
-    Private Shared Function OpenAndFill(button As String) As Form
+    ''' <summary>Opens the launcher and clicks its button.</summary>
+    Private Shared Function Open(button As String) As Form
         Dim launcher = Global.TorneNix.My.MyProject.Forms.Login_Form
         launcher.Show()
         CType(launcher.Controls.Find(button, True).Single(), Button).PerformClick()
-        Dim form = Application.OpenForms.Cast(Of Form)().Last()
+        Return Application.OpenForms.Cast(Of Form)().Last()
+    End Function
+
+    ''' <summary>Fills every empty text box of the form with its own name.</summary>
+    Private Shared Function Fill(form As Form) As Form
         For Each box In TextBoxes(form).Where(Function(b) b.Text = "")
             box.Text = box.Name & " a&b=c"
         Next
@@ -56,7 +60,7 @@ Public Class SendFormTests
     <InlineData("HostServerButton", "SavedUsername", "Email sent successfully! We will update your server details as soon as possible.|Host server at your own risk. Skyforge is not responsible for server issues.", "EmailTextBox ServerIPTextbox ServerPortTextBox ServerPasswordTextBox")>
     Public Sub SendMailsEveryFieldThenClearsAllButTheName(button As String, setting As String, dialogs As String, cleared As String)
         RunUi(Sub()
-                  Dim form = OpenAndFill(button)
+                  Dim form = Fill(Open(button))
                   Dim boxes = TextBoxes(form).ToList()
                   Dim expected = dialogs.Split("|"c).Where(Function(d) d <> "").ToList()
                   Assert.Equal(expected, Send(form, expected.Count))
@@ -70,13 +74,30 @@ Public Class SendFormTests
               End Sub)
     End Sub
 
+    <Fact>
+    Public Sub SignUpFromTheRulesIsConfirmedOnceForEachName()
+        Dim name = "Ranger" & Guid.NewGuid().ToString("N")
+        RunUi(Sub()
+                  For Each reply In {"Sign up successful! A confirmation email has been sent to you, you can now log in.", "Sign up failed!"}
+                      Open("SignUpButton")
+                      Global.TorneNix.My.MyProject.Forms.Rules.Button1.PerformClick()
+                      Dim signUp = CType(Fill(Application.OpenForms.OfType(Of RegisterForm)().Last()), RegisterForm)
+                      signUp.NameTextBox.Text = name
+                      Assert.Equal({reply}, Send(signUp, 1))
+                  Next
+                  Assert.Single(File.ReadAllLines(outbox), "name: " & name)
+                  Assert.Equal(name, Global.TorneNix.My.MySettings.Default.SavedUsername)
+                  CloseAll()
+              End Sub)
+    End Sub
+
     <Theory>
     <InlineData("ContactButton")>
     <InlineData("NameChangeButton")>
     <InlineData("HostServerButton")>
     Public Sub BlankFieldSendsNothing(button As String)
         RunUi(Sub()
-                  Dim form = OpenAndFill(button)
+                  Dim form = Fill(Open(button))
                   CType(form.Controls.Find("EmailTextBox", True).Single(), TextBox).Text = "  "
                   Assert.Equal({"All fields are required!"}, Send(form, 1))
                   Assert.False(File.Exists(outbox))
@@ -92,7 +113,7 @@ Public Class SendFormTests
         ' With a folder in the outbox file's place the site cannot send the mail and says so.
         Directory.CreateDirectory(outbox)
         RunUi(Sub()
-                  Dim form = OpenAndFill(button)
+                  Dim form = Fill(Open(button))
                   Assert.Equal({failure}, Send(form, 1))
                   Assert.All(TextBoxes(form), Sub(box) Assert.NotEqual("", box.Text))
                   CloseAll()
@@ -106,12 +127,12 @@ Public Class SendFormTests
     Public Sub NameComesFromTheSettingElseCredentialsAndIsLocked(button As String, setting As String)
         File.WriteAllLines(credentials, {"  Ranger  ", "password"})
         RunUi(Sub()
-                  Dim name = CType(OpenAndFill(button).Controls.Find("NameTextBox", True).Single(), TextBox)
+                  Dim name = CType(Fill(Open(button)).Controls.Find("NameTextBox", True).Single(), TextBox)
                   Assert.Equal({"Ranger", "True"}, {name.Text, name.ReadOnly.ToString()})
                   Assert.Equal("Ranger", Global.TorneNix.My.MySettings.Default(setting))
                   CloseAll()
                   Global.TorneNix.My.MySettings.Default(setting) = "Saved"
-                  name = CType(OpenAndFill(button).Controls.Find("NameTextBox", True).Single(), TextBox)
+                  name = CType(Fill(Open(button)).Controls.Find("NameTextBox", True).Single(), TextBox)
                   Assert.Equal({"Saved", "True"}, {name.Text, name.ReadOnly.ToString()})
                   CloseAll()
               End Sub)

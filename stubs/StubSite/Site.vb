@@ -1,10 +1,12 @@
 ' Stand-in for the launcher's web sites, which can't be had here: a small HTTPS server on
 ' 127.0.0.1:443 that answers for contact.example, launcher.example, servers.example and
 ' updates.example. The form endpoints "send" their mail by appending it to outbox.txt in the
-' outbox folder; /TorneNixUpdate/ serves the files of the update folder.
+' outbox folder (a sign-up also records the name in registered.txt there, and a name already
+' registered is refused); /TorneNixUpdate/ serves the files of the update folder.
 ' Usage: mono StubSite.exe OUTBOX_FOLDER UPDATE_FOLDER (stubs/setup.sh starts it).
 Imports System.Collections.Generic
 Imports System.IO
+Imports System.Linq
 Imports System.Net
 Imports System.Text
 Imports System.Web
@@ -14,6 +16,7 @@ Module Site
     Private ReadOnly Forms As New Dictionary(Of String, String()) From {
         {"contact.example/send_contact_mail.php", {"fname", "lname", "name", "email", "message"}},
         {"launcher.example/send_name_change_mail.php", {"name", "newname", "email", "reason"}},
+        {"launcher.example/send_register_mail.php", {"fname", "lname", "name", "email"}},
         {"servers.example/send_host_server.php", {"name", "email", "server_ip", "server_port", "server_password"}}}
 
     Private outbox As String
@@ -70,6 +73,13 @@ Module Site
         For Each field In fields
             If String.IsNullOrWhiteSpace(form(field)) Then Return "All fields are required: " & field & " is missing."
         Next
+        If route.EndsWith("/send_register_mail.php") Then
+            Dim registered = Path.Combine(outbox, "registered.txt")
+            If IO.File.Exists(registered) AndAlso IO.File.ReadAllLines(registered).Contains(form("name"), StringComparer.OrdinalIgnoreCase) Then
+                Return "The multiplayer name " & form("name") & " is already registered."
+            End If
+            IO.File.AppendAllText(registered, form("name") & vbLf)
+        End If
         Dim mail As New StringBuilder("Mail from https://" & route & vbLf)
         For Each field In fields
             mail.Append(field & ": " & form(field) & vbLf)
