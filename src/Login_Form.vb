@@ -1,6 +1,7 @@
 Public Class Login_Form
     Private Sub Login_Form_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Me.Icon = My.Resources.Homecoming_icon
+        AutoUpdater.CheckForUpdates()
     End Sub
 
     Private Sub SignUpButton_Click(sender As Object, e As EventArgs) Handles SignUpButton.Click

@@ -1,5 +1,5 @@
 #!/usr/bin/env bash
-# Sets up the stand-ins of stubs/ and starts the stand-in web site (StubSite) in the background:
+# Sets up the stand-ins of stubs/ (StubSite, msiexec) and starts the stand-in web site (StubSite) in the background:
 # builds them into DIR/bin, makes a local CA and a certificate for contact.example,
 # launcher.example, servers.example and updates.example, trusts the CA, maps those names to
 # 127.0.0.1 in /etc/hosts and serves them on port 443. Run as root; safe to run again.
@@ -12,7 +12,10 @@ dir=$(cd "${1:-$here}" && pwd)
 names="contact.example launcher.example servers.example updates.example"
 mkdir -p "$dir/outbox"
 [ -d "$dir/update" ] || cp -r "$here/update" "$dir/update"
-dotnet build "$here/StubSite" -o "$dir/bin" -nologo -v q
+for stub in StubSite msiexec; do dotnet build "$here/$stub" -o "$dir/bin" -nologo -v q; done
+# Mono starts a .NET exe found on PATH by its bare name, which fails: msiexec.exe is a script.
+printf '#!/bin/sh\nexec mono "%s/msiexec-stand-in.exe" "$@"\n' "$dir/bin" > "$dir/bin/msiexec.exe"
+chmod +x "$dir/bin/msiexec.exe"
 
 certs=~/.config/.mono/httplistener
 ca=/usr/local/share/ca-certificates/tornenix-stub.crt

@@ -5,37 +5,26 @@ Imports System.Threading
 
 ''' <summary>Runs form code on a thread of its own, pumps its messages and answers its dialogs.</summary>
 Public Module Ui
-    ' One thread for every test's forms: WinForms under Mono posts the Await continuations of every
-    ' thread to the thread that first made a WindowsFormsSynchronizationContext.
-    Private ReadOnly work As New Concurrent.BlockingCollection(Of Action)
-    Private ReadOnly uiThread As Thread = StartUiThread()
-
-    Private Function StartUiThread() As Thread
-        Dim t As New Thread(Sub()
-                                SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
-                                For Each item In work.GetConsumingEnumerable()
-                                    item()
-                                Next
-                            End Sub) With {.IsBackground = True}
-        t.SetApartmentState(ApartmentState.STA)
-        t.Start()
-        Return t
-    End Function
-
     Public Sub RunUi(body As Action)
         Dim failure As Exception = Nothing
-        Using done As New ManualResetEventSlim()
-            work.Add(Sub()
-                         Try
-                             body()
-                         Catch ex As Exception
-                             failure = ex
-                         Finally
-                             done.Set()
-                         End Try
-                     End Sub)
-            done.Wait()
-        End Using
+        Dim t As New Thread(Sub()
+                                Try
+                                    ' Application.Exit ends every later message loop of its thread, so each test
+                                    ' gets a thread. WinForms under Mono posts every Await continuation to one
+                                    ' control, made on the first thread that used a WindowsFormsSynchronizationContext:
+                                    ' each thread gets its own.
+                                    SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext())
+                                    Dim invoker As New Control()
+                                    invoker.CreateControl()
+                                    GetType(WindowsFormsSynchronizationContext).GetField("invoke_control", BindingFlags.Static Or BindingFlags.NonPublic).SetValue(Nothing, invoker)
+                                    body()
+                                Catch ex As Exception
+                                    failure = ex
+                                End Try
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.Start()
+        t.Join()
         If failure IsNot Nothing Then Throw New Exception(failure.ToString())
     End Sub
 
