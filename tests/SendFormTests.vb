@@ -1,6 +1,6 @@
 Imports TorneNix
 
-''' <summary>ContactForm, Name_Change_Form and Host_Your_Server, each opened from the launcher's button, against the stand-in site.</summary>
+''' <summary>The send forms (ContactForm, Name_Change_Form, Host_Your_Server and RegisterForm) as the launcher opens them, against the stand-in site.</summary>
 Public Class SendFormTests
     Implements IDisposable
 

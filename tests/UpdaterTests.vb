@@ -73,7 +73,7 @@ Public Class UpdaterTests
         Assert.Equal({"An update is available. Do you want to continue?", "What is new"}, OpenLauncher(Newer(), DialogResult.Yes))
         Assert.Equal({"TorneNix.msi"}, Directory.GetFiles(work).Select(AddressOf Path.GetFileName))
         Assert.Equal(1234, New FileInfo(Path.Combine(work, "TorneNix.msi")).Length)
-        PumpUntil(Function() File.Exists(msiexecLog))
+        PumpUntil(Function() File.Exists(msiexecLog) AndAlso File.ReadAllText(msiexecLog).EndsWith(vbLf))
         Assert.Equal("/i TorneNix.msi" & vbTab & "TorneNix.msi 1234 bytes", File.ReadAllText(msiexecLog).TrimEnd())
     End Sub
 
