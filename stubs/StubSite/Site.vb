@@ -46,19 +46,14 @@ Module Site
     Private Sub Answer(context As HttpListenerContext)
         Dim request = context.Request
         Dim route = request.Url.Host & request.Url.AbsolutePath
+        ' The launcher asks for update files such as /TorneNixUpdate//version.txt: the file name is the last segment.
+        Dim update = Path.Combine(updates, Path.GetFileName(request.Url.AbsolutePath))
         Dim body As Byte()
         If request.HttpMethod = "POST" AndAlso Forms.ContainsKey(route) Then
             Dim form = HttpUtility.ParseQueryString(New StreamReader(request.InputStream, Encoding.UTF8).ReadToEnd())
             body = Encoding.UTF8.GetBytes(Send(route, Forms(route), form))
-        ElseIf request.HttpMethod = "GET" AndAlso route.StartsWith("updates.example/TorneNixUpdate/") Then
-            ' The launcher asks for names such as /TorneNixUpdate//version.txt: the file name is the last segment.
-            Dim file = Path.Combine(updates, Path.GetFileName(request.Url.AbsolutePath))
-            If Not IO.File.Exists(file) Then
-                context.Response.StatusCode = 404
-                body = Encoding.UTF8.GetBytes("Not found")
-            Else
-                body = IO.File.ReadAllBytes(file)
-            End If
+        ElseIf request.HttpMethod = "GET" AndAlso route.StartsWith("updates.example/TorneNixUpdate/") AndAlso File.Exists(update) Then
+            body = File.ReadAllBytes(update)
         Else
             context.Response.StatusCode = 404
             body = Encoding.UTF8.GetBytes("Not found")
