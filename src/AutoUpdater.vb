@@ -24,11 +24,11 @@ Public Class AutoUpdater
                 ' Show the message box with the text from the .txt file before proceeding
                 MessageBox.Show(GetMessageFromTextFile(), "TorneNix - Update Information", MessageBoxButtons.OK, MessageBoxIcon.Information)
                 CleanOldFiles()
-                DownloadLatestVersion()
+                If Not DownloadLatestVersion() Then Return
 
                 ' Wait for the zip file to be fully ready before extracting
                 WaitForFileReady(".\TorneNix.zip")
-                ExtractUpdate()
+                If Not ExtractUpdate() Then Return
 
                 ' Wait for the MSI to be fully ready before installing
                 WaitForFileReady(".\TorneNix.msi")
@@ -60,19 +60,21 @@ Public Class AutoUpdater
         End Try
     End Function
 
-    Private Shared Sub DownloadLatestVersion()
+    Private Shared Function DownloadLatestVersion() As Boolean
         Dim updateUrl As String = BaseURL & "/TorneNix.zip"
         Try
             Using client As New WebClient()
                 client.DownloadFile(updateUrl, "TorneNix.zip")
             End Using
+            Return True
         Catch ex As Exception
             MessageBox.Show("Download failed: " & ex.Message, "TorneNix", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Application.Exit()
+            Return False
         End Try
-    End Sub
+    End Function
 
-    Private Shared Sub ExtractUpdate()
+    Private Shared Function ExtractUpdate() As Boolean
         Try
             Dim zipFilePath As String = ".\TorneNix.zip"
             Dim tempDir As String = ".\"
@@ -85,11 +87,13 @@ Public Class AutoUpdater
             End Using
 
             ZipFile.ExtractToDirectory(zipFilePath, tempDir)
+            Return True
         Catch ex As Exception
             MessageBox.Show("Extraction failed: " & ex.Message)
             Application.Exit()
+            Return False
         End Try
-    End Sub
+    End Function
 
     Private Shared Sub InstallLatestVersion()
         Try

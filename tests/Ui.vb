@@ -23,8 +23,9 @@ Public Module Ui
                                 End Try
                             End Sub)
         t.SetApartmentState(ApartmentState.STA)
+        t.IsBackground = True
         t.Start()
-        t.Join()
+        If Not t.Join(TimeSpan.FromMinutes(1)) Then Throw New TimeoutException("The forms did not finish.")
         If failure IsNot Nothing Then Throw New Exception(failure.ToString())
     End Sub
 

@@ -83,6 +83,17 @@ Public Class UpdaterTests
         Assert.Equal(3, Directory.GetFiles(work).Length)
     End Sub
 
+    <Theory>
+    <InlineData(Nothing, "Download failed: ")>
+    <InlineData("not a zip", "Extraction failed: ")>
+    Public Sub FailedDownloadOrExtractionEndsTheProgram(package As String, failure As String)
+        Dim served = Path.Combine(updates, "TorneNix.zip")
+        If package Is Nothing Then File.Delete(served) Else File.WriteAllText(served, package)
+        Dim texts = OpenLauncher(Newer(), DialogResult.Yes)
+        Assert.Equal({"An update is available. Do you want to continue?", "What is new"}, texts.Take(2))
+        Assert.StartsWith(failure, Assert.Single(texts.Skip(2)))
+    End Sub
+
     <Fact>
     Public Sub MissingVersionEndsTheProgram()
         Assert.Equal({"Unable to fetch the latest version from the server."}, OpenLauncher(Nothing, DialogResult.OK))
