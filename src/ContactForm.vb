@@ -16,9 +16,9 @@ Public Class ContactForm
             ' Not found in settings, check Credentials.txt
             Dim credentialsPath As String = Path.Combine(Application.StartupPath, "Credentials.txt")
             If File.Exists(credentialsPath) Then
-                ' Only the first line is used, trimmed; an empty file leaves the name editable.
+                ' Only the first line is used, trimmed; an empty file or a blank first line leaves the name editable.
                 Dim lines As String() = File.ReadAllLines(credentialsPath)
-                If lines.Length > 0 Then
+                If lines.Length > 0 AndAlso Not String.IsNullOrWhiteSpace(lines(0)) Then
                     Dim name As String = lines(0).Trim()
                     NameTextBox.Text = name
                     NameTextBox.ReadOnly = True

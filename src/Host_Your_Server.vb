@@ -18,7 +18,7 @@ Public Class Host_Your_Server
             If File.Exists(CredentialsPath) Then
                 Dim lines As String() = File.ReadAllLines(CredentialsPath)
 
-                If lines.Length > 0 Then
+                If lines.Length > 0 AndAlso Not String.IsNullOrWhiteSpace(lines(0)) Then
                     Dim Username As String = lines(0).Trim()
                     NameTextBox.Text = Username
                     NameTextBox.ReadOnly = True

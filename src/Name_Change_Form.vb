@@ -15,9 +15,9 @@ Public Class Name_Change_Form
             Dim localPath As String = Path.Combine(Application.StartupPath, "Credentials.txt")
             If File.Exists(localPath) Then
                 Dim lines As String() = File.ReadAllLines(localPath)
-                ' An empty file leaves the box editable; otherwise the trimmed first line is
-                ' cached so later loads skip the file.
-                If lines.Length > 0 Then
+                ' An empty file or a blank first line leaves the box editable; otherwise the trimmed
+                ' first line is cached so later loads skip the file.
+                If lines.Length > 0 AndAlso Not String.IsNullOrWhiteSpace(lines(0)) Then
                     Dim username As String = lines(0).Trim()
                     NameTextBox.Text = username
                     NameTextBox.ReadOnly = True
