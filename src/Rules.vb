@@ -4,7 +4,7 @@ Public Class Rules
     ''' Rule texts are added at load rather than in the designer. Each label is docked to fill its
     ''' tab page, so the text wraps to the page width.
     ''' </summary>
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Rules_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
 
         ' If the Asap font is not installed, Windows Forms substitutes a default font, so the
