@@ -44,10 +44,10 @@ Public Class AutoUpdater
     End Sub
 
     Private Shared Function GetLatestVersionFromServer() As Version
-        Dim versionUrl As String = BaseURL & "/version.txt?ts=" & CStr(DateTime.UtcNow.Ticks)
+        Dim versionUrl As String = BaseURL & "/version.txt?ts=" & DateTime.UtcNow.Ticks
         Try
-            Dim request = DirectCast(WebRequest.Create(versionUrl), HttpWebRequest)
-            Using response = DirectCast(request.GetResponse(), HttpWebResponse)
+            Dim request = WebRequest.Create(versionUrl)
+            Using response = request.GetResponse()
                 Using reader As New StreamReader(response.GetResponseStream())
                     Dim latestVersionString As String = reader.ReadToEnd().Trim()
                     Return New Version(latestVersionString)
@@ -77,16 +77,16 @@ Public Class AutoUpdater
     Private Shared Function ExtractUpdate() As Boolean
         Try
             Dim zipFilePath As String = ".\TorneNix.zip"
-            Dim tempDir As String = ".\"
+            Dim destinationDir As String = ".\"
 
             Using archive As ZipArchive = ZipFile.OpenRead(zipFilePath)
                 For Each entry As ZipArchiveEntry In archive.Entries
-                    Dim destinationPath As String = Path.Combine(tempDir, entry.FullName)
+                    Dim destinationPath As String = Path.Combine(destinationDir, entry.FullName)
                     If File.Exists(destinationPath) Then File.Delete(destinationPath)
                 Next
             End Using
 
-            ZipFile.ExtractToDirectory(zipFilePath, tempDir)
+            ZipFile.ExtractToDirectory(zipFilePath, destinationDir)
             Return True
         Catch ex As Exception
             MessageBox.Show("Extraction failed: " & ex.Message)
@@ -168,8 +168,7 @@ Public Class AutoUpdater
         Dim textFileUrl As String = BaseURL & "/message.txt"
         Try
             Using client As New WebClient()
-                Dim message As String = client.DownloadString(textFileUrl)
-                Return message
+                Return client.DownloadString(textFileUrl)
             End Using
         Catch ex As Exception
             MessageBox.Show("Unable to fetch update message.", "TorneNix", MessageBoxButtons.OK, MessageBoxIcon.Error)
